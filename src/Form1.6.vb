@@ -1,0 +1,171 @@
+Imports System
+Imports System.Drawing
+Imports System.Windows.Forms
+Imports System.IO
+Imports System.Threading
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ' *************************************************************************
+    '      Event Specific Procedure: menu items
+#Region "View menu items..."
+    Private Sub mnu_lang_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_lang_5.Click
+        ' The choice is written to config.ini before LoadIniFile and CheckFontSize run.
+        Dim ini As Object = New IniFile(App_Path & "config.ini")
+        With ini
+            .WriteString("misc", "current_lang", mnu_lang_5.Text)
+        End With
+
+        ' Only one language item stays checked.
+        mnu_lang_1.Checked = False
+        mnu_lang_2.Checked = False
+        mnu_lang_3.Checked = False
+        mnu_lang_4.Checked = False
+        mnu_lang_5.Checked = True
+
+        LoadIniFile()
+        CheckFontSize()
+    End Sub
+
+    Private Sub mnu_view_showhand_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_view_showhand.Click
+        Dim ini As Object
+        ' Toggles the finger guide and saves "1" or "0" under show_hand to match the new state.
+        If Not mnu_view_showhand.Checked = True Then
+            mnu_view_showhand.Checked = True
+
+            pic_finger_1.Visible = True
+            pic_finger_2.Visible = True
+
+            ini = New IniFile(App_Path & "config.ini")
+            With ini
+                .WriteString("misc", "show_hand", "1")
+            End With
+        Else
+            mnu_view_showhand.Checked = False
+
+            pic_finger_1.Visible = False
+            pic_finger_2.Visible = False
+
+            ini = New IniFile(App_Path & "config.ini")
+            With ini
+                .WriteString("misc", "show_hand", "0")
+            End With
+        End If
+    End Sub
+
+    Private Sub mnu_view_fontsize_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_view_fontsize_0.Click
+        SetTextFontSize(12)
+        CheckFontSize()
+    End Sub
+
+
+    Private Sub mnu_view_fontsize_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_view_fontsize_1.Click
+        SetTextFontSize(14)
+        CheckFontSize()
+    End Sub
+
+    Private Sub mnu_view_fontsize_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_view_fontsize_2.Click
+        SetTextFontSize(16)
+        CheckFontSize()
+    End Sub
+
+
+    Private Sub mnu_view_fontsize_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_view_fontsize_3.Click
+        SetTextFontSize(20)
+        CheckFontSize()
+    End Sub
+
+    Private Sub mnu_view_fontsize_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_view_fontsize_4.Click
+        SetTextFontSize(22)
+        CheckFontSize()
+    End Sub
+#End Region
+
+#Region "File menu items..."
+    Private Sub mnu_file_profile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_file_profile.Click
+        ' The old ID is kept so a reload happens only when OpenUserProfile actually changed the
+        ' user.
+        Dim prevUser As Object
+        prevUser = currentUserID
+
+        Call OpenUserProfile()
+
+        ' Falls back to the first lesson only when the list has at least one entry; otherwise
+        ' currentLesson stays empty.
+        If currentLesson = "" And UBound(lessonList) >= 0 Then
+            currentLesson = lessonList(0)
+        End If
+        If prevUser = currentUserID Then
+            Exit Sub
+        End If
+        ' An empty ID loads no lesson.
+        If Not currentUserID = "" Then
+            Call loadLesson(App_Path & lessonFolder & currentLesson)
+        End If
+    End Sub
+
+    Private Sub mnu_file_open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_file_open.Click
+        ' Clearing the name first means a cancelled dialog leaves it empty and exits, instead of
+        ' reloading the previously opened file.
+        dlg1.FileName = vbNullString
+        dlg1.ShowDialog()
+        If dlg1.FileName = vbNullString Then Exit Sub
+        Call loadLesson(dlg1.FileName)
+    End Sub
+#End Region
+
+    ' *************************************************************************
+    '      Event Specific Procedure: Status menu item
+    Private Sub mnu_view_status_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_view_status.Click
+        Dim frm As New frm_evaluate()
+
+        frm.ShowDialog()
+    End Sub
+
+    ' *************************************************************************
+    '      Event Specific Procedure: btn_next
+    Private Function getLessonIndex(ByVal currentLesson As String) As String
+        Dim i
+        Dim lessonIndex
+
+        lessonIndex = 0
+        For i = 0 To UBound(lessonList)
+            If lessonList(i) = currentLesson Then
+                lessonIndex = i
+                Exit For
+            End If
+        Next
+        getLessonIndex = lessonIndex
+    End Function
+
+    Private Sub previousLesson()
+        Dim lessonIndex
+        lessonIndex = getLessonIndex(currentLesson)
+        ' On the first lesson, or one not in the list, this does nothing.
+        If lessonIndex > 0 Then
+            currentLesson = lessonList(lessonIndex - 1)
+            Call loadLesson(App_Path & lessonFolder & currentLesson)
+        End If
+    End Sub
+
+    Private Sub nextLesson()
+        Dim lessonIndex
+        lessonIndex = getLessonIndex(currentLesson)
+        ' With an empty lessonList, UBound is -1 and lessonIndex is 0, so neither branch runs and
+        ' nothing happens.
+        If lessonIndex < UBound(lessonList) Then
+            currentLesson = lessonList(lessonIndex + 1)
+            Call loadLesson(App_Path & lessonFolder & currentLesson)
+        ElseIf lessonIndex = UBound(lessonList) Then
+            Timer1.Enabled = False
+            Call HighlightPosition(0, 0, 0, 0, 0)
+            grp_result.Text = ""
+            Text1.Text = ""
+            lbl_next_char.Text = ""
+            mnu_file_next.Enabled = False
+            btn_next.Enabled = False
+            MsgBox(c_FinishAll, MsgBoxStyle.Exclamation, c_Congrate)
+        End If
+    End Sub
+
+End Class
