@@ -19,7 +19,28 @@ Partial Public Class Form1
 
 #Region " Timer Routine "
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Bar1.PerformStep()
         UpdateStatus()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the figures that the lesson's tags leave on, and the time left. Speeds count the
+    ''' right keys over the seconds used, five keys a word. A running lesson whose time is up ends.
+    ''' </summary>
+    Private Sub UpdateStatus()
+        Dim used As Single = Lesson_Time - Bar1.Value
+        Dim status As String = ""
+        If used > 0 Then
+            cps = correctKeyCount / used
+            wpm = cps * 60 / 5
+        End If
+        If showAccuracy Then status &= c_Accuracy & c_Colon & Int(100 * correctKeyCount / Math.Max(1, correctKeyCount + errorCount)) & "%   "
+        If showComplete Then status &= c_Overall & c_Colon & Int(100 * Cur_Text_Pos / Math.Max(1, Text1.TextLength)) & "%   "
+        If showErrorCount Then status &= c_Error & c_Colon & errorCount & "   "
+        If showWpm Then status &= c_WPM & c_Colon & wpm
+        lblStatus.Text = Trim(status)
+        lblTime.Text = c_Duration & c_Colon & ConvertTime(Bar1.Value)
+        If Timer1.Enabled And Bar1.Value = 0 Then FinishLesson()
     End Sub
 #End Region
 
@@ -327,6 +348,60 @@ ERR1:
 
 #End Region
 
+#Region " Keyboard guide "
+    ''' <summary>
+    ''' Highlights the key that types the first character of Keys, and for a Shift character the
+    ''' Shift key of the other hand. A character on no key shows no highlight.
+    ''' </summary>
+    Private Sub ShowFinger(ByVal Keys As String)
+        Dim c As String = LeftStr(Keys, 1)
+        Dim row, col, level As Short
+        Dim x As Single
+        If c = "" Then
+            HighlightPosition(0, 0, 0, 0, 0)
+        ElseIf c = KeySpace Or c = KeyZWSP Or c = KeyNBSP Then
+            HighlightPosition(4, 4, 6, 0, 0)
+        ElseIf c = Chr(13) Then
+            HighlightPosition(12.75, 2, 2.25, 0, 0)
+        Else
+            For row = 0 To 3
+                For col = 0 To 12
+                    For level = 0 To 2
+                        If KeyRow(row, col, level) = c Then
+                            ' Each row starts further right, as on the keyboard.
+                            x = col + Choose(row + 1, 1, 1.5, 1.75, 2.25)
+                            If level <> 1 Then
+                                HighlightPosition(x, row, 1, 0, 0)
+                            ElseIf x < 7 Then
+                                HighlightPosition(x, row, 1, 12.25, 2.75)
+                            Else
+                                HighlightPosition(x, row, 1, 0, 2.25)
+                            End If
+                            Exit Sub
+                        End If
+                    Next
+                Next
+            Next
+            HighlightPosition(0, 0, 0, 0, 0)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Puts pic_keyboard_highlight over a key of pic_keyboard, whose keys stand on a grid 15 keys
+    ''' wide and 5 rows high: X and W are the key's left edge and width in keys, Row its row (0 the
+    ''' digits, 4 the space bar). ShiftX and ShiftW put pic_keyboard_highlight_1 over a Shift key;
+    ''' a ShiftW of 0 hides it, and a W of 0 hides both.
+    ''' </summary>
+    Private Sub HighlightPosition(ByVal X As Single, ByVal Row As Short, ByVal W As Single, ByVal ShiftX As Single, ByVal ShiftW As Single)
+        Dim keyW As Single = pic_keyboard.Width / 15
+        Dim keyH As Single = pic_keyboard.Height / 5
+        pic_keyboard_highlight.Visible = W > 0
+        pic_keyboard_highlight_1.Visible = W > 0 And ShiftW > 0
+        If W > 0 Then pic_keyboard_highlight.SetBounds(kbdL + AdjustX + X * keyW, kbdT + AdjustY + Row * keyH, W * keyW - 2 * AdjustX, keyH - 2 * AdjustY)
+        If ShiftW > 0 Then pic_keyboard_highlight_1.SetBounds(kbdL + AdjustX + ShiftX * keyW, kbdT + AdjustY + 3 * keyH, ShiftW * keyW - 2 * AdjustX, keyH - 2 * AdjustY)
+    End Sub
+#End Region
+
 #Region " TypingLesson Routine "
     Private Function KeyType(ByVal e As System.Windows.Forms.KeyPressEventArgs)
 
@@ -393,13 +468,6 @@ Render:
 
 
     End Function
-
-#End Region
-
-#Region " Constants "
-
-    Const SP As Integer = 32 ' space
-    Const ZWSP As Integer = 8203
 
 #End Region
 

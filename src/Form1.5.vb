@@ -267,4 +267,14 @@ Partial Public Class Form1
         lblTime.Text = c_Duration & c_Colon & ConvertTime(CShort(Lesson_Time))
     End Sub
 
+    ''' <summary>
+    ''' Field N (0, 1, 2) of a value whose fields are separated by "|": "Khmer OS System|10|16"
+    ''' gives "16" for N = 2. A missing field gives "".
+    ''' </summary>
+    Private Function ParseChar(ByVal Value As String, ByVal N As Short) As String
+        Dim fields() As String = Split(Value, "|")
+        If N < fields.Length Then Return fields(N)
+        Return ""
+    End Function
+
 End Class

@@ -53,6 +53,13 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' The lesson text takes the language's font at Size points.
+    ''' </summary>
+    Private Sub SetTextFontSize(ByVal Size As Single)
+        Text1.Font = New System.Drawing.Font(c_FontName, Size, FontStyle.Regular)
+    End Sub
+
     Private Sub mnu_view_fontsize_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_view_fontsize_0.Click
         SetTextFontSize(12)
         CheckFontSize()
@@ -78,6 +85,40 @@ Partial Public Class Form1
     Private Sub mnu_view_fontsize_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_view_fontsize_4.Click
         SetTextFontSize(22)
         CheckFontSize()
+    End Sub
+#End Region
+
+#Region "Start"
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        LoadIniFile()
+        CheckFontSize()
+
+        ' The lesson files of the folder that userprofiles.ini names, sorted by name.
+        lessonFolder = New IniFile(App_Path & "userprofiles.ini").GetString("settings", "lesson folder", "") & "\"
+        File_Num = 0
+        File_in_Dir(0) = Dir(App_Path & lessonFolder & "*.txt")
+        Do While File_in_Dir(File_Num) <> "" And File_Num < UBound(File_in_Dir)
+            File_Num += 1
+            File_in_Dir(File_Num) = Dir()
+        Loop
+        ReDim lessonList(File_Num - 1)
+        Array.Copy(File_in_Dir, lessonList, File_Num)
+        Array.Sort(lessonList, StringComparer.Ordinal)
+
+        ' The second highlight marks the Shift key, over the keyboard picture like the first.
+        pic_keyboard_highlight_1.BackgroundImage = pic_keyboard_highlight.BackgroundImage
+        grp_lesson.Controls.Add(pic_keyboard_highlight_1)
+        pic_keyboard_highlight_1.BringToFront()
+        kbdL = pic_keyboard.Left
+        kbdT = pic_keyboard.Top
+        AdjustX = 1
+        AdjustY = 1
+    End Sub
+
+    Private Sub Form1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        ' The profile dialog takes its icon from the active form, which is set once this window
+        ' is shown.
+        mnu_file_profile.PerformClick()
     End Sub
 #End Region
 

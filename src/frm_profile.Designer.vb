@@ -1,4 +1,4 @@
-Partial Class frm_profile
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class frm_profile
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.

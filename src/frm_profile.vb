@@ -5,7 +5,7 @@ Public Class frm_profile
     Private Sub frm_profile_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Font = New Font(c_FontName, c_FontSizeSmall, FontStyle.Regular)
         Me.Text = c_File_Profile
-        Me.Icon = frm_main.ActiveForm.Icon()
+        Me.Icon = Form1.ActiveForm.Icon()
         loadProfile()
     End Sub
 

@@ -1,0 +1,77 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms in process on copies of the shipped files, and answers the modal
+''' boxes that they open.
+''' </summary>
+Module Harness
+
+    ''' <summary>
+    ''' Copies the shipped settings and lessons into a new folder and points the program at it.
+    ''' </summary>
+    Function NewHome() As String
+        Dim home As String = IO.Path.Combine(IO.Path.GetTempPath(), "typing-" & Guid.NewGuid().ToString("N"))
+        Dim shipped As String = AppDomain.CurrentDomain.BaseDirectory
+        IO.Directory.CreateDirectory(IO.Path.Combine(home, "lessons"))
+        For Each name In {"config.ini", "keyboard.ini", "userprofiles.ini", "lessons/lesson01.txt", "lessons/lesson02.txt", "lessons/lesson03.txt"}
+            IO.File.Copy(IO.Path.Combine(shipped, name), IO.Path.Combine(home, name))
+        Next
+        App_Path = home & "\"
+        Return home
+    End Function
+
+    ''' <summary>
+    ''' Runs Act while a timer hands each modal box that opens to the next of Handlers (or closes
+    ''' it when none is left); gives the boxes' captions in the order they opened.
+    ''' </summary>
+    Function Answering(ByVal act As Action, ByVal ParamArray handlers() As Action(Of Form)) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim known As New List(Of Form)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If f.Visible AndAlso f.Modal AndAlso Not known.Contains(f) Then
+                        known.Add(f)
+                        seen.Add(f.Text)
+                        If seen.Count <= handlers.Length Then handlers(seen.Count - 1)(f) Else f.Close()
+                    End If
+                Next
+            End Sub
+        timer.Start()
+        Try
+            act()
+        Finally
+            timer.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    ''' <summary>
+    ''' Opens the main window as the program does, choosing the profile dialog's current user.
+    ''' </summary>
+    Function StartProgram() As Form1
+        Dim main As New Form1
+        Answering(Sub()
+                      main.Show()
+                      Application.DoEvents()
+                  End Sub, Sub(f) Click(f, "btn_ok"))
+        Return main
+    End Function
+
+    Sub Click(ByVal f As Form, ByVal button As String)
+        CType(f.Controls(button), Button).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Types one character into the lesson box, as a key press of the window would.
+    ''' </summary>
+    Sub Press(ByVal box As TextBox, ByVal key As Char)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(key)})
+    End Sub
+
+    Function ReadUtf16(ByVal path As String) As String
+        Return IO.File.ReadAllText(path, Text.Encoding.Unicode)
+    End Function
+
+End Module
