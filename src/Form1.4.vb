@@ -231,20 +231,20 @@ ERR1:
             Char_Correct(i) = ""
         Next
 
-        Me.Text = c_Title & " - " & currentLesson
-
         tX.Text = OpenFile(filename)
 
         ' find current experiment folder
         dir = ""
-        ' The file name after the last backslash becomes currentLesson.
+        ' The file name after the last backslash (or slash, in a path that a file dialog gives
+        ' under Mono) becomes currentLesson.
         For i = Len(filename) To 1 Step -1
-            If Mid$(filename, i, 1) = "\" Then
+            If Mid$(filename, i, 1) = "\" Or Mid$(filename, i, 1) = "/" Then
                 dir = Mid$(filename, i + 1, Len(filename) - i + 1)
                 Exit For
             End If
         Next
         If dir <> "" Then currentLesson = dir
+        Me.Text = c_Title & " - " & currentLesson
 
         ' check lesson tags
         If ReadTag(tX, "accuracy") = "0" Then
@@ -403,6 +403,10 @@ ERR1:
 #End Region
 
 #Region " TypingLesson Routine "
+    Private Sub Text1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text1.KeyPress
+        KeyType(e)
+    End Sub
+
     Private Function KeyType(ByVal e As System.Windows.Forms.KeyPressEventArgs)
 
         ' The first key press starts the timer. Once Bar1 has reached 0, keys are ignored until a
@@ -444,7 +448,7 @@ Render:
                     Cur_Text_Pos -= 1
                     correctKeyCount -= 1
                     Next_Char = Mid$(Text1.Text, Cur_Text_Pos + 1, 2)
-                    If Next_Char = Chr(10) Then
+                    If LeftStr(Next_Char, 1) = Chr(10) Then
                         Cur_Text_Pos -= 1
                         Next_Char = Mid$(Text1.Text, Cur_Text_Pos + 1, 2)
                     End If

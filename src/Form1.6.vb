@@ -179,6 +179,18 @@ Partial Public Class Form1
         getLessonIndex = lessonIndex
     End Function
 
+    Private Sub btn_next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_next.Click, mnu_file_next.Click
+        nextLesson()
+    End Sub
+
+    Private Sub btn_prev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_prev.Click, mnu_file_prev.Click
+        previousLesson()
+    End Sub
+
+    Private Sub btn_restart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_restart.Click, mnu_file_reload.Click
+        Call loadLesson(App_Path & lessonFolder & currentLesson)
+    End Sub
+
     Private Sub previousLesson()
         Dim lessonIndex
         lessonIndex = getLessonIndex(currentLesson)

@@ -17,6 +17,10 @@ Module Harness
             IO.File.Copy(IO.Path.Combine(shipped, name), IO.Path.Combine(home, name))
         Next
         App_Path = home & "\"
+        ' A new program has no user, lesson or finished lesson yet.
+        currentUserID = ""
+        currentLesson = ""
+        ReDim finishList(-1)
         Return home
     End Function
 
@@ -68,6 +72,26 @@ Module Harness
     ''' </summary>
     Sub Press(ByVal box As TextBox, ByVal key As Char)
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(key)})
+    End Sub
+
+    ''' <summary>
+    ''' Types Text into the lesson box, a line break as one Enter.
+    ''' </summary>
+    Sub TypeText(ByVal box As TextBox, ByVal text As String)
+        For Each key As Char In text.Replace(vbLf, "")
+            Press(box, key)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Lets the window handle its events, Timer1's ticks among them, for Milliseconds.
+    ''' </summary>
+    Sub Wait(ByVal milliseconds As Integer)
+        Dim clock As Diagnostics.Stopwatch = Diagnostics.Stopwatch.StartNew()
+        Do While clock.ElapsedMilliseconds < milliseconds
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
     End Sub
 
     Function ReadUtf16(ByVal path As String) As String
