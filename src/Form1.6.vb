@@ -9,11 +9,11 @@ Partial Public Class Form1
     ' *************************************************************************
     '      Event Specific Procedure: menu items
 #Region "View menu items..."
-    Private Sub mnu_lang_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_lang_5.Click
+    Private Sub mnu_lang_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_lang_1.Click, mnu_lang_2.Click, mnu_lang_3.Click, mnu_lang_4.Click, mnu_lang_5.Click
         ' The choice is written to config.ini before LoadIniFile and CheckFontSize run.
         Dim ini As Object = New IniFile(App_Path & "config.ini")
         With ini
-            .WriteString("misc", "current_lang", mnu_lang_5.Text)
+            .WriteString("misc", "current_lang", sender.Text)
         End With
 
         ' Only one language item stays checked.
@@ -21,7 +21,8 @@ Partial Public Class Form1
         mnu_lang_2.Checked = False
         mnu_lang_3.Checked = False
         mnu_lang_4.Checked = False
-        mnu_lang_5.Checked = True
+        mnu_lang_5.Checked = False
+        sender.Checked = True
 
         LoadIniFile()
         CheckFontSize()
@@ -154,6 +155,20 @@ Partial Public Class Form1
         Call loadLesson(dlg1.FileName)
     End Sub
 #End Region
+
+    Private Sub mnu_file_exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_file_exit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub mnu_edit_editor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_edit_editor.Click
+        Dim frm As New Form2()
+
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub mnu_help_about_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_help_about.Click
+        frm3.ShowDialog()
+    End Sub
 
     ' *************************************************************************
     '      Event Specific Procedure: Status menu item

@@ -26,7 +26,7 @@ Public Class Form2
                 ' Mid is 1-based, so this looks backwards for the last "\" and takes the i
                 ' characters after it. For example, with "C:\a\b.txt" (10 chars), i = 5 finds "\"
                 ' and tmeg becomes "b.txt". Only names up to 20 characters are found.
-                If Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.Length - i, 1) = "\" Then
+                If Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.Length - i, 1) = "\" Or Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.Length - i, 1) = "/" Then
                     tmeg = Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.Length - i + 1, i)
                     Exit For
                 End If

@@ -162,7 +162,7 @@ Public Class frm_evaluate
         End If
 
         avg = Int(passMax / finishCnt)
-        If avg <= 0 Then
+        If Not avg > 0 Then
             avg = 0
         End If
         ' Int truncates the share: 7 of 20 lessons shows 35%, 1 of 3 shows 33%.

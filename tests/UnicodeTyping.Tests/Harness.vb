@@ -31,6 +31,7 @@ Module Harness
     Function Answering(ByVal act As Action, ByVal ParamArray handlers() As Action(Of Form)) As List(Of String)
         Dim seen As New List(Of String)
         Dim known As New List(Of Form)
+        Dim failure As Exception = Nothing
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
@@ -38,7 +39,18 @@ Module Harness
                     If f.Visible AndAlso f.Modal AndAlso Not known.Contains(f) Then
                         known.Add(f)
                         seen.Add(f.Text)
-                        If seen.Count <= handlers.Length Then handlers(seen.Count - 1)(f) Else f.Close()
+                        Dim handler As Action(Of Form) = If(seen.Count <= handlers.Length, handlers(seen.Count - 1), Sub(box) box.Close())
+                        ' Run after this tick, so that the timer goes on ticking for the boxes
+                        ' that the handler opens; a failed assertion closes the box.
+                        f.BeginInvoke(New Action(
+                            Sub()
+                                Try
+                                    handler(f)
+                                Catch ex As Exception
+                                    If failure Is Nothing Then failure = ex
+                                    f.Close()
+                                End Try
+                            End Sub))
                     End If
                 Next
             End Sub
@@ -48,6 +60,7 @@ Module Harness
         Finally
             timer.Dispose()
         End Try
+        If failure IsNot Nothing Then Throw failure
         Return seen
     End Function
 
@@ -68,9 +81,9 @@ Module Harness
     End Sub
 
     ''' <summary>
-    ''' Types one character into the lesson box, as a key press of the window would.
+    ''' Types one character into a box, as a key press of the window would.
     ''' </summary>
-    Sub Press(ByVal box As TextBox, ByVal key As Char)
+    Sub Press(ByVal box As Control, ByVal key As Char)
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(key)})
     End Sub
 
