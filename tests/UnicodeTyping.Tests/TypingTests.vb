@@ -49,6 +49,31 @@ Public Class TypingTests
     End Sub
 
     <Fact>
+    Public Sub KeyGuideMarksTheKeyAndShiftForAShiftCharacter()
+        NewHome()
+        Dim main As Form1 = StartProgram()
+        Try
+            Dim keyboard As PictureBox = main.pic_keyboard
+            Dim shift As PictureBox = main.grp_lesson.Controls.OfType(Of PictureBox)().Single(Function(p) p.Name = "")
+            Dim rowOf = Function(p As PictureBox) (p.Top - keyboard.Top) * 5 \ keyboard.Height
+            ' ក is k's plain character, on the middle row.
+            Assert.Equal(2, rowOf(main.pic_keyboard_highlight))
+            Assert.False(shift.Visible)
+            ' The space between the letters: the space bar, on the bottom row.
+            TypeText(main.Text1, "ក")
+            Assert.Equal(4, rowOf(main.pic_keyboard_highlight))
+            ' គ is k with Shift: the left Shift key is marked too.
+            TypeText(main.Text1, " ខ ")
+            Assert.Equal(2, rowOf(main.pic_keyboard_highlight))
+            Assert.True(shift.Visible)
+            Assert.Equal(3, rowOf(shift))
+            Assert.InRange(shift.Left - keyboard.Left, 0, 2)
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OutOfTimeSavesNothing()
         Dim home As String = NewHome()
         Dim before As String = ReadUtf16(home & "/userprofiles.ini")
