@@ -83,9 +83,9 @@ Module Module1
     Public App_Path As String = CurDir() + "\"
 
     ''' <summary>
-    ''' These shared Short counters are reused by OpenFile, SaveFile and ReadTag and stop at 32767.
+    ''' These shared counters are reused by OpenFile, SaveFile and ReadTag.
     ''' </summary>
-    Private oneByte As Short, oneByteB As Byte, oneString As String, i As Short, j As Short
+    Private oneByte As Short, oneByteB As Byte, oneString As String, i As Integer, j As Integer
 
     Public Function OpenFile(ByVal LessonName As String) As String
         On Error GoTo ErrorHandler
@@ -130,11 +130,12 @@ ErrorHandler:
         End If
         FileOpen(1, LessonName, OpenMode.Binary, OpenAccess.Write)
         ' These come first because OpenFile checks for FF FE at the start.
-        FilePut(1, &HFF, 1)
-        FilePut(1, &HFE, 2)
+        FilePut(1, CByte(&HFF), 1)
+        FilePut(1, CByte(&HFE), 2)
         j = 2
         For i = 1 To Len(SaveString)
-            oneByte = AscW(Mid(SaveString, i, 1))
+            ' The code's two bytes as a Short, so that a character above U+7FFF fits as well.
+            oneByte = BitConverter.ToInt16(BitConverter.GetBytes(AscW(Mid(SaveString, i, 1))), 0)
             ' Character i goes to byte 2i+1; for "ab", "a" lands at 3 and "b" at 5, matching the
             ' read loop in OpenFile.
             FilePut(1, oneByte, i + j)

@@ -177,7 +177,8 @@ Public Class MenuTests
         Dim main As Form1 = StartProgram()
         Try
             Dim path As String = App_Path & "lessons\lesson02.txt"
-            Dim edited As String = OpenFile(path).Replace("[duration=1]", "[duration=3]")
+            ' A long lesson, with a character above U+7FFF.
+            Dim edited As String = OpenFile(path).Replace("[duration=1]", "[duration=3]") & New String("ក"c, 17000) & "한"
             Dim boxes As List(Of String) = Answering(
                 Sub() main.mnu_edit_editor.PerformClick(),
                 Sub(f)
