@@ -50,13 +50,11 @@ Public Class frm_profile
             Exit Sub
         End If
         curUID = New IniFile(App_Path + "userprofiles.ini")
-        ' The first empty slot is taken, so names in slots after it are not compared for
-        ' duplicates.
+        ' The first empty slot is taken, and the names in every slot are compared for duplicates.
         For i = 0 To 99
             Me.Name = curUID.GetString("user" + Format(i, "00"), "name", "")
             If Me.Name = "" Then
-                newUID = "user" + Format(i, "00")
-                Exit For
+                If newUID = "" Then newUID = "user" + Format(i, "00")
             ElseIf Me.Name = cmb_profile.Text Then
                 MsgBox("""" + Me.Name + """" + " " + c_ErrorCreate, MsgBoxStyle.Critical, c_Error)
                 Exit Sub
@@ -114,9 +112,9 @@ Public Class frm_profile
             End If
         Next i1
         ' If no later user section follows, the removed section runs to the end of the file.
-        If del2 = 0 Then del2 = Len(str1)
+        If del2 = 0 Then del2 = Len(str1) + 1
         str2 = Mid(str1, 1, del1)
-        str3 = Mid(str1, del2, Len(str1) - del2)
+        str3 = Mid(str1, del2, Len(str1) - del2 + 1)
         str1 = str2 + str3
         SaveFile(App_Path + "userprofiles.ini", str1)
 

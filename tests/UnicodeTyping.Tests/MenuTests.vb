@@ -107,7 +107,7 @@ Public Class MenuTests
                 Sub() main.mnu_file_profile.PerformClick(),
                 Sub(f)
                     Dim dialog As frm_profile = f
-                    For Each name In {"Sokha", "Dara", "Guest"}
+                    For Each name In {"Sokha", "Guest", "Dara"}
                         dialog.cmb_profile.Text = name
                         dialog.btn_remove.PerformClick()
                     Next
@@ -116,9 +116,10 @@ Public Class MenuTests
             Assert.Equal({"Profile", "UnicodeTyping", "UnicodeTyping", "Error"}, boxes)
             Assert.Equal("", profiles.GetString("user01", "name", ""))
             Assert.Equal("", profiles.GetString("user01", "lesson01.txt", ""))
-            Assert.Equal("", profiles.GetString("user02", "name", ""))
-            Assert.Equal("Guest", profiles.GetString("user00", "name", ""))
+            Assert.Equal("", profiles.GetString("user00", "name", ""))
             Assert.Equal("lessons", profiles.GetString("settings", "lesson folder", ""))
+            ' The section after each removed one stays whole, to the file's last line break.
+            Assert.EndsWith("[user02]" & vbCrLf & "name=Dara" & vbCrLf, ReadUtf16(App_Path & "userprofiles.ini"))
         Finally
             main.Dispose()
         End Try
