@@ -80,7 +80,7 @@ Module Module1
     Public lessonList(-1) As String
     Public finishList(-1) As String
 
-    Public App_Path As String = CurDir() + "\"
+    Public App_Path As String = Application.StartupPath + "\"
 
     ''' <summary>
     ''' These shared counters are reused by OpenFile, SaveFile and ReadTag.
