@@ -22,10 +22,10 @@ Public Class Form2
         Dim tmeg As String ' temporary message
         If OpenFileDialog1.FileName <> Nothing Then
             TextEdit1.Text = Module1.OpenFile(OpenFileDialog1.FileName)
-            For i = 1 To 20
+            For i = 1 To OpenFileDialog1.FileName.Length - 1
                 ' Mid is 1-based, so this looks backwards for the last "\" and takes the i
                 ' characters after it. For example, with "C:\a\b.txt" (10 chars), i = 5 finds "\"
-                ' and tmeg becomes "b.txt". Only names up to 20 characters are found.
+                ' and tmeg becomes "b.txt".
                 If Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.Length - i, 1) = "\" Or Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.Length - i, 1) = "/" Then
                     tmeg = Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.Length - i + 1, i)
                     Exit For
