@@ -176,6 +176,7 @@ Partial Public Class Form1
         Dim frm As New frm_evaluate()
 
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     ' *************************************************************************

@@ -107,7 +107,7 @@ Public Class frm_evaluate
             'draw vertical bar 
             For i = 0 To finish
                 x1 = INTfinishCount * i
-                G.DrawLine(myPen, x1, bottomX, x1, topX)
+                G.DrawLine(myPen, x1, bottomY, x1, topY)
             Next
 
             '//drawing pass block & horizontal line & current 
@@ -159,6 +159,7 @@ Public Class frm_evaluate
 
                 G.DrawString(i, F_normal, myBrushBlack, bottomX, y1)
             Next
+            G.Dispose()
         End If
 
         avg = Int(passMax / finishCnt)
