@@ -164,6 +164,7 @@ Partial Public Class Form1
         Dim frm As New Form2()
 
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub mnu_help_about_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_help_about.Click
