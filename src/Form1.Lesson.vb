@@ -67,8 +67,8 @@ Partial Public Class Form1
 
 #Region " Sub(s): OpenUserProfile; ConvertChar; ConvertTime; CountLine; ParseText; FinishLesson;"
     Private Function OpenUserProfile()
-        Dim temp As New frm_profile
-        temp.ShowDialog()
+        Dim frm As New frm_profile
+        frm.ShowDialog()
         ' If the profile dialog ends with no user chosen, the folder, lesson and finished list are
         ' left as they were.
         If currentUserID = "" Then Exit Function
@@ -223,7 +223,7 @@ ERR1:
             Char_Correct(i) = ""
         Next
 
-        tX.Text = OpenFile(filename)
+        lessonFile.Text = OpenFile(filename)
 
         ' find current experiment folder
         dir = ""
@@ -239,46 +239,46 @@ ERR1:
         Me.Text = c_Title & " - " & currentLesson
 
         ' check lesson tags
-        If ReadTag(tX, "accuracy") = "0" Then
+        If ReadTag(lessonFile, "accuracy") = "0" Then
             showAccuracy = False
         Else
             showAccuracy = True
         End If
 
-        If ReadTag(tX, "typed") = "0" Then
+        If ReadTag(lessonFile, "typed") = "0" Then
             showComplete = False
         Else
             showComplete = True
         End If
 
-        If ReadTag(tX, "error") = "0" Then
+        If ReadTag(lessonFile, "error") = "0" Then
             showErrorCount = False
         Else
             showErrorCount = True
         End If
 
-        If ReadTag(tX, "wpm") = "0" Then
+        If ReadTag(lessonFile, "wpm") = "0" Then
             showWpm = False
         Else
             showWpm = True
         End If
 
-        If ReadTag(tX, "textbox") = "0" Then
+        If ReadTag(lessonFile, "textbox") = "0" Then
             Text1.Top = pic_keyboard.Top
         Else
             Text1.Top = 136
         End If
 
-        grp_lesson.Text = ReadTag(tX, "title")
+        grp_lesson.Text = ReadTag(lessonFile, "title")
         If grp_lesson.Text = "" Then grp_lesson.Text = c_Lesson
         ' Duration is given in minutes, e.g. "2.5" gives 150 s. A missing or non-numeric value
         ' gives 0, which falls back to 60 s.
-        Lesson_Time = Val(ReadTag(tX, "duration")) * 60
+        Lesson_Time = Val(ReadTag(lessonFile, "duration")) * 60
 
         If Lesson_Time = 0 Then Lesson_Time = 60
         lblTime.Text = c_Duration & c_Colon & ConvertTime(Lesson_Time)
-        Text1.Text = ReadTag(tX, "text")
-        lbl_info.Text = ReadTag(tX, "info")
+        Text1.Text = ReadTag(lessonFile, "text")
+        lbl_info.Text = ReadTag(lessonFile, "info")
         If lbl_info.Text <> "" Then grp_result.Text = c_Greeting & " " & currentUserName Else grp_result.Text = ""
         Bar1.Maximum = Lesson_Time
         Bar1.Value = Bar1.Maximum

@@ -9,7 +9,7 @@ Partial Public Class Form1
     ' *************************************************************************
     '      Event Specific Procedure: menu items
 #Region "View menu items..."
-    Private Sub mnu_lang_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_lang_1.Click, mnu_lang_2.Click, mnu_lang_3.Click, mnu_lang_4.Click, mnu_lang_5.Click
+    Private Sub mnu_lang_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnu_lang_1.Click, mnu_lang_2.Click, mnu_lang_3.Click, mnu_lang_4.Click, mnu_lang_5.Click
         ' The choice is written to config.ini before LoadIniFile and CheckFontSize run.
         Dim ini As Object = New IniFile(App_Path & "config.ini")
         With ini

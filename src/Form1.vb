@@ -101,7 +101,7 @@ Partial Public Class Form1
     ''' These are created as the form is constructed, before InitializeComponent runs, and each
     ''' Form1 owns its own Form3 instance.
     ''' </summary>
-    Dim tX As New TextBox
+    Dim lessonFile As New TextBox
     Dim frm3 As New Form3
     Dim pic_keyboard_highlight_1 As New PictureBox
     Dim pnl_keyboard As New Panel

@@ -85,7 +85,7 @@ Module Module1
     ''' <summary>
     ''' These shared counters are reused by OpenFile, SaveFile and ReadTag.
     ''' </summary>
-    Private oneByte As Short, oneByteB As Byte, oneString As String, i As Integer, j As Integer
+    Private twoBytes As Short, oneByteB As Byte, oneString As String, i As Integer, j As Integer
 
     Public Function OpenFile(ByVal LessonName As String) As String
         On Error GoTo ErrorHandler
@@ -99,12 +99,12 @@ Module Module1
         End If
         ' Reading a Short at byte 1 joins the first two bytes low byte first, so a file starting
         ' FF FE matches &HFEFF and is read as UTF-16.
-        FileGet(1, oneByte, 1)
-        If oneByte = &HFEFFS Then
+        FileGet(1, twoBytes, 1)
+        If twoBytes = &HFEFFS Then
             ' Start at byte 3 to skip the mark, then take two bytes per character.
             For i = 3 To LOF(1) - 1 Step 2
-                FileGet(1, oneByte, i)
-                oneString = oneString & ChrW(oneByte)
+                FileGet(1, twoBytes, i)
+                oneString = oneString & ChrW(twoBytes)
             Next
         Else
             ' With no mark, each byte becomes one character through Chr and the system code page.
@@ -135,10 +135,10 @@ ErrorHandler:
         j = 2
         For i = 1 To Len(SaveString)
             ' The code's two bytes as a Short, so that a character above U+7FFF fits as well.
-            oneByte = BitConverter.ToInt16(BitConverter.GetBytes(AscW(Mid(SaveString, i, 1))), 0)
+            twoBytes = BitConverter.ToInt16(BitConverter.GetBytes(AscW(Mid(SaveString, i, 1))), 0)
             ' Character i goes to byte 2i+1; for "ab", "a" lands at 3 and "b" at 5, matching the
             ' read loop in OpenFile.
-            FilePut(1, oneByte, i + j)
+            FilePut(1, twoBytes, i + j)
             j = j + 1
         Next i
         FileClose(1)

@@ -11,30 +11,30 @@ Public Class Form2
     End Sub
 
     Dim i As Int16
-    Dim temp As String
+    Dim lastFileName As String
 
     Private Sub btn_open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_open.Click
         ' Keep the current name so it can be restored if the dialog is cancelled, because the next
         ' line clears it.
-        temp = OpenFileDialog1.FileName
+        lastFileName = OpenFileDialog1.FileName
         OpenFileDialog1.FileName = Nothing
         OpenFileDialog1.ShowDialog()
-        Dim tmeg As String ' temporary message
+        Dim fileTitle As String
         If OpenFileDialog1.FileName <> Nothing Then
             TextEdit1.Text = Module1.OpenFile(OpenFileDialog1.FileName)
             For i = 1 To OpenFileDialog1.FileName.Length - 1
                 ' Mid is 1-based, so this looks backwards for the last "\" and takes the i
                 ' characters after it. For example, with "C:\a\b.txt" (10 chars), i = 5 finds "\"
-                ' and tmeg becomes "b.txt".
+                ' and fileTitle becomes "b.txt".
                 If Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.Length - i, 1) = "\" Or Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.Length - i, 1) = "/" Then
-                    tmeg = Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.Length - i + 1, i)
+                    fileTitle = Mid(OpenFileDialog1.FileName, OpenFileDialog1.FileName.Length - i + 1, i)
                     Exit For
                 End If
             Next i
-            Me.Text = Module1.c_Edit_Editor & " - " & tmeg
+            Me.Text = Module1.c_Edit_Editor & " - " & fileTitle
         Else
             ' On cancel, Save keeps writing to the previously opened file.
-            OpenFileDialog1.FileName = temp
+            OpenFileDialog1.FileName = lastFileName
         End If
     End Sub
 

@@ -26,7 +26,7 @@ Public Class frm_evaluate
         btn_close.Text = c_Close
 
         Dim allPasses(-1) As Integer
-        Dim i, j, l, lessonName, flag, numOfLesson, finish, passMax, s, flagX As Object
+        Dim i, j, l, lessonName, lessonNumber, numOfLesson, finish, passSum, s, lessonNumberX As Object
         Dim finishCnt As Integer
         Dim lesson As String
         Dim avg As Object
@@ -81,10 +81,10 @@ Public Class frm_evaluate
             G = GetGraphicsObject()
             G.Clear(Color.Silver)
 
-            Dim INTfinishCount As Integer
+            Dim columnWidth As Integer
             ' Column width in pixels: with the 512 px picture and finish = 10, each column is 51
             ' px.
-            INTfinishCount = Int(topX / finish)
+            columnWidth = Int(topX / finish)
 
             Dim myPen As Object = Pens.LightGray
             Dim myBrushBlack As Object = Brushes.Black
@@ -106,47 +106,46 @@ Public Class frm_evaluate
             Next
             'draw vertical bar 
             For i = 0 To finish
-                x1 = INTfinishCount * i
+                x1 = columnWidth * i
                 G.DrawLine(myPen, x1, bottomY, x1, topY)
             Next
 
             '//drawing pass block & horizontal line & current 
 
-            maxPass = allPasses(0) : passMax = 0
+            maxPass = allPasses(0) : passSum = 0
 
             For i = 0 To UBound(finishList)
                 '//drawing block
-                x1 = INTfinishCount * finList(i)
+                x1 = columnWidth * finList(i)
                 ' Scores are matched to columns by index, so the lessons with a stored score must
                 ' be exactly those in finishList, in lessonList order.
                 y2 = bottomY - allPasses(i) * step_num
 
                 ' The gray copy, offset by 2 px, is drawn first so the green bar covers most of it
                 ' and leaves a shadow.
-                G.FillRectangle(myBrushGray, x1 + 2, y2 + 2, INTfinishCount - 1, bottomY - y2 - 1)
-                G.FillRectangle(myBrushGreen, x1, y2, INTfinishCount - 1, bottomY - y2 - 1)
+                G.FillRectangle(myBrushGray, x1 + 2, y2 + 2, columnWidth - 1, bottomY - y2 - 1)
+                G.FillRectangle(myBrushGreen, x1, y2, columnWidth - 1, bottomY - y2 - 1)
 
-                flag = Format(finList(i) + 1, "00")
+                lessonNumber = Format(finList(i) + 1, "00")
                 ' Format gives a string such as "04"; Mod turns it back into a number, so only
                 ' even lesson numbers get a label.
-                If flag Mod 2 = 0 Then
-                    flagX = x1 + INTfinishCount / 2 - 9
+                If lessonNumber Mod 2 = 0 Then
+                    lessonNumberX = x1 + columnWidth / 2 - 9
 
                     '//drawing number
-                    G.DrawString(flag, F_normal, myBrushSilver, flagX - 1, bottomY - 20)
-                    G.DrawString(flag, F_normal, myBrushSilver, flagX + 1, bottomY - 20)
-                    G.DrawString(flag, F_normal, myBrushSilver, flagX, bottomY - 19)
-                    G.DrawString(flag, F_normal, myBrushSilver, flagX, bottomY - 21)
+                    G.DrawString(lessonNumber, F_normal, myBrushSilver, lessonNumberX - 1, bottomY - 20)
+                    G.DrawString(lessonNumber, F_normal, myBrushSilver, lessonNumberX + 1, bottomY - 20)
+                    G.DrawString(lessonNumber, F_normal, myBrushSilver, lessonNumberX, bottomY - 19)
+                    G.DrawString(lessonNumber, F_normal, myBrushSilver, lessonNumberX, bottomY - 21)
 
                     ' The four silver copies above, each offset by 1 px, outline this black text
                     ' so it stays readable over the bars.
-                    G.DrawString(flag, F_normal, myBrushBlack, flagX, bottomY - 20)
+                    G.DrawString(lessonNumber, F_normal, myBrushBlack, lessonNumberX, bottomY - 20)
                 End If
 
                 If allPasses(i) > maxPass Then maxPass = allPasses(i)
-                ' passMax is a running sum, not a maximum; the average below divides it by
-                ' finishCnt.
-                passMax = passMax + allPasses(i)
+                ' The average below divides this running sum by finishCnt.
+                passSum = passSum + allPasses(i)
 
             Next
             For i = 0 To gridtotal Step step_num
@@ -162,7 +161,7 @@ Public Class frm_evaluate
             G.Dispose()
         End If
 
-        avg = Int(passMax / finishCnt)
+        avg = Int(passSum / finishCnt)
         If Not avg > 0 Then
             avg = 0
         End If

@@ -15,7 +15,7 @@ Public Class frm_profile
     End Sub
 
     Private Sub btn_ok_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_ok.Click
-        Dim i As Object, p_User_ID As Object
+        Dim i As Object, p_User_ID As Object, profileName As String
         Dim U_profiles As Object = New IniFile(App_Path + "userprofiles.ini")
 
         'Determine User's ID and assign to currentUserID
@@ -25,8 +25,8 @@ Public Class frm_profile
         ' Profiles live in sections user00 to user99; Format(7, "00") gives "user07". The first
         ' slot whose name matches wins.
         For i = 0 To 99
-            Me.Name = U_profiles.GetString("user" + Format(i, "00"), "name", "")
-            If (Me.Name = currentUserName) Then
+            profileName = U_profiles.GetString("user" + Format(i, "00"), "name", "")
+            If (profileName = currentUserName) Then
                 currentUserID = ("user" + Format(i, "00"))
                 Exit For
             End If
@@ -43,27 +43,27 @@ Public Class frm_profile
     End Sub
 
     Private Sub btn_create_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_create.Click
-        Dim i As Object, curUID As Object, newUID As String
+        Dim i As Object, U_profiles As Object, newUID As String, profileName As String
 
         If Len(cmb_profile.Text) < 4 Then
             MsgBox(c_ErrorCreate1, MsgBoxStyle.Exclamation, c_Error)
             Exit Sub
         End If
-        curUID = New IniFile(App_Path + "userprofiles.ini")
+        U_profiles = New IniFile(App_Path + "userprofiles.ini")
         ' The first empty slot is taken, and the names in every slot are compared for duplicates.
         For i = 0 To 99
-            Me.Name = curUID.GetString("user" + Format(i, "00"), "name", "")
-            If Me.Name = "" Then
+            profileName = U_profiles.GetString("user" + Format(i, "00"), "name", "")
+            If profileName = "" Then
                 If newUID = "" Then newUID = "user" + Format(i, "00")
-            ElseIf Me.Name = cmb_profile.Text Then
-                MsgBox("""" + Me.Name + """" + " " + c_ErrorCreate, MsgBoxStyle.Critical, c_Error)
+            ElseIf profileName = cmb_profile.Text Then
+                MsgBox("""" + profileName + """" + " " + c_ErrorCreate, MsgBoxStyle.Critical, c_Error)
                 Exit Sub
             End If
         Next i
         currentUserID = newUID
         currentUserName = cmb_profile.Text
-        curUID.WriteString("settings", "current user", newUID)
-        curUID.WriteString(newUID, "name", cmb_profile.Text)
+        U_profiles.WriteString("settings", "current user", newUID)
+        U_profiles.WriteString(newUID, "name", cmb_profile.Text)
         Me.Close()
     End Sub
 
@@ -73,15 +73,15 @@ Public Class frm_profile
 
     Private Sub btn_remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_remove.Click
         Dim del1 As Integer, del2 As Integer, i1 As Integer
-        Dim str1 As String, str2 As String, str3 As String
-        Dim Uprofiles As Object = New IniFile(App_Path + "userprofiles.ini")
+        Dim str1 As String, str2 As String, str3 As String, profileName As String
+        Dim U_profiles As Object = New IniFile(App_Path + "userprofiles.ini")
 
         'Determine User's ID (currentUserID) for removing
         currentUserName = cmb_profile.Text
         currentUserID = ""
         For i1 = 0 To 99
-            Me.Name = Uprofiles.GetString("user" + Format(i1, "00"), "name", "")
-            If (Me.Name = currentUserName) Then
+            profileName = U_profiles.GetString("user" + Format(i1, "00"), "name", "")
+            If (profileName = currentUserName) Then
                 currentUserID = ("user" + Format(i1, "00"))
                 Exit For
             End If
@@ -124,26 +124,26 @@ Public Class frm_profile
     End Sub
 
     Private Sub loadProfile()
-        Dim i As Object, curUID As Object, name(99) As String
+        Dim i As Object, U_profiles As Object, name(99) As String, profileName As String
         cmb_profile.Items.Clear()
 
         'Load on frm_profile_Load and btn_remove_Click
-        curUID = New IniFile(App_Path + "userprofiles.ini")
+        U_profiles = New IniFile(App_Path + "userprofiles.ini")
         For i = 0 To 99
-            name(i) = curUID.GetString("user" + Format(i, "00"), "name", "")
+            name(i) = U_profiles.GetString("user" + Format(i, "00"), "name", "")
             If Not name(i) = "" Then cmb_profile.Items.Add(name(i))
         Next
-        currentUserID = curUID.GetString("settings", "current user", "")
+        currentUserID = U_profiles.GetString("settings", "current user", "")
 
-        currentUserName = CStr(curUID.GetString(currentUserID, "name", ""))
-        currentLesson = curUID.GetString(currentUserID, "recent", "")
+        currentUserName = CStr(U_profiles.GetString(currentUserID, "name", ""))
+        currentLesson = U_profiles.GetString(currentUserID, "recent", "")
 
         ' If the stored current user has no name, the first slot that has a name becomes current.
         If currentUserName = "" Then
             For i = 0 To 99
-                Me.Name = curUID.GetString("user" + Format(i, "00"), "name", "")
-                If Me.Name <> "" Then
-                    currentUserName = Me.Name
+                profileName = U_profiles.GetString("user" + Format(i, "00"), "name", "")
+                If profileName <> "" Then
+                    currentUserName = profileName
                     currentUserID = ("user" + Format(i, "00"))
                     Exit For
                 End If
