@@ -182,7 +182,7 @@ Partial Public Class Form1
 
     ' *************************************************************************
     '      Event Specific Procedure: btn_next
-    Private Function getLessonIndex(ByVal currentLesson As String) As String
+    Private Function getLessonIndex(ByVal currentLesson As String) As Integer
         Dim i
         Dim lessonIndex
 

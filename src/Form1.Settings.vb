@@ -263,8 +263,9 @@ Partial Public Class Form1
         End If
 
         lblStatus.Text = "" 'default
-        ' CShort throws an OverflowException if Lesson_Time is outside -32768 to 32767.
-        lblTime.Text = c_Duration & c_Colon & ConvertTime(CShort(Lesson_Time))
+        ' ConvertTime takes a Short, so a Lesson_Time outside -32768 to 32767 throws an
+        ' OverflowException.
+        lblTime.Text = c_Duration & c_Colon & ConvertTime(Lesson_Time)
     End Sub
 
     ''' <summary>

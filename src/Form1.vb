@@ -143,22 +143,18 @@ Partial Public Class Form1
     Dim LangID As String
     Dim kbdL, kbdT, AdjustX, AdjustY As Short 'keyboard position
 
-    ''' <summary>
-    ''' The S suffix makes these literals Short; every value here fits in 16 bits, so widening to
-    ''' Integer leaves it unchanged.
-    ''' </summary>
-    Const SP As Integer = &H20S
+    Const SP As Integer = &H20
 
-    Const ZWSP As Integer = &H200BS 'zero-width space in between words 8203 
-    Const ZWNJ As Integer = &H200CS 'zero-width space at line boundaries 8204
+    Const ZWSP As Integer = &H200B 'zero-width space in between words 8203 
+    Const ZWNJ As Integer = &H200C 'zero-width space at line boundaries 8204
 
-    Const ZWJ As Integer = &H200DS 'invisible character used to differentiate between concatenational and non-concatenational forms 8205 
+    Const ZWJ As Integer = &H200D 'invisible character used to differentiate between concatenational and non-concatenational forms 8205 
     Const INKHMER As Integer = &H6044 '24644
     ''' <summary>
     ''' Inclusive bounds of the Unicode block U+1780 to U+17FF, so the range holds 128 code points.
     ''' </summary>
-    Const MINUNIC As Integer = &H1780S ' 6016
-    Const MAXUNIC As Integer = &H17FFS '6143
+    Const MINUNIC As Integer = &H1780 ' 6016
+    Const MAXUNIC As Integer = &H17FF '6143
 #End Region
 
 End Class

@@ -122,7 +122,7 @@ ErrorHandler:
         OpenFile = ""
     End Function
 
-    Public Function SaveFile(ByVal LessonName As String, ByVal SaveString As String) As String
+    Public Function SaveFile(ByVal LessonName As String, ByVal SaveString As String) As Boolean
         On Error GoTo SaveFile_Error
         ' The old file is deleted first so that a shorter text leaves none of its bytes behind.
         If FileExist(LessonName) Then
@@ -167,7 +167,7 @@ SaveFile_Error:
         Next i
     End Function
 
-    Public Function FileExist(ByVal File As String) As Long
+    Public Function FileExist(ByVal File As String) As Boolean
         Return (StrComp(Dir(File), "") <> 0)
     End Function
 

@@ -166,7 +166,7 @@ Public Class frm_evaluate
             avg = 0
         End If
         ' Int truncates the share: 7 of 20 lessons shows 35%, 1 of 3 shows 33%.
-        lbl_num_of_pass.Text = CStr(finishCnt) & " / " & numOfLesson & " (" & Int((finishCnt / numOfLesson) * 100) & "%)"
+        lbl_num_of_pass.Text = finishCnt & " / " & numOfLesson & " (" & Int((finishCnt / numOfLesson) * 100) & "%)"
         lbl_max_wpm.Text = maxPass & " " & c_WPM
         lbl_avg_wpm.Text = avg & " " & c_WPM
 
@@ -174,10 +174,8 @@ Public Class frm_evaluate
     End Sub
     Function GetGraphicsObject() As System.Drawing.Graphics
         Dim b As New Bitmap(Width, Height)
-        pic_performance.BackgroundImage = CType(b, Image)
-        Dim g As System.Drawing.Graphics
-        g = Graphics.FromImage(b)
-        Return g
+        pic_performance.BackgroundImage = b
+        Return Graphics.FromImage(b)
     End Function
 
     Private Sub btn_close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_close.Click

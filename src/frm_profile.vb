@@ -135,7 +135,7 @@ Public Class frm_profile
         Next
         currentUserID = U_profiles.GetString("settings", "current user", "")
 
-        currentUserName = CStr(U_profiles.GetString(currentUserID, "name", ""))
+        currentUserName = U_profiles.GetString(currentUserID, "name", "")
         currentLesson = U_profiles.GetString(currentUserID, "recent", "")
 
         ' If the stored current user has no name, the first slot that has a name becomes current.
