@@ -225,7 +225,6 @@ ERR1:
 
         lessonFile.Text = OpenFile(filename)
 
-        ' find current experiment folder
         dir = ""
         ' The file name after the last backslash (or slash, in a path that a file dialog gives
         ' under Mono) becomes currentLesson.

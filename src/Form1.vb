@@ -9,10 +9,6 @@ Partial Public Class Form1
 
 #Region " Windows Form Designer generated code "
 
-    ''' <summary>
-    ''' The WithEvents controls stay Nothing until InitializeComponent runs, so any setup using them
-    ''' belongs after that call.
-    ''' </summary>
     Public Sub New()
         MyBase.New()
 
@@ -25,8 +21,6 @@ Partial Public Class Form1
 
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Managed components are released only when disposing is True; a finalizer call passes
-        ' False and must not touch them. The base call runs in both cases.
         If disposing Then
             If Not (components Is Nothing) Then
                 components.Dispose()
@@ -38,10 +32,6 @@ Partial Public Class Form1
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' WithEvents lets Handles clauses attach; assigning a new control to the field moves those
-    ''' handlers to it.
-    ''' </summary>
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
 
     Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
@@ -69,9 +59,6 @@ Partial Public Class Form1
     Friend WithEvents lbl_next As System.Windows.Forms.Label
     Friend WithEvents mnu_help_about As System.Windows.Forms.MenuItem
 
-    ''' <summary>
-    ''' VB array sizes are upper bounds, so this holds 101 entries, indexes 0 to 100.
-    ''' </summary>
     Private File_in_Dir(100) As String
     Private File_Num As Short
     ''' <summary>
@@ -89,18 +76,11 @@ Partial Public Class Form1
     Private Char_Correct(100) As String
     Private File_name As String
     Private temp As String
-    ''' <summary>
-    ''' vbCrLf is two characters, carriage return then line feed.
-    ''' </summary>
     Private Chr_New_Line As String = vbCrLf
     Private wpm As Short
     Private cps As Single
     Friend WithEvents lbl_info As System.Windows.Forms.TextBox
     Friend WithEvents dlg1 As System.Windows.Forms.OpenFileDialog
-    ''' <summary>
-    ''' These are created as the form is constructed, before InitializeComponent runs, and each
-    ''' Form1 owns its own Form3 instance.
-    ''' </summary>
     Dim lessonFile As New TextBox
     Dim frm3 As New Form3
     Dim pic_keyboard_highlight_1 As New PictureBox
