@@ -124,7 +124,7 @@ Public Class frm_profile
     End Sub
 
     Private Sub loadProfile()
-        Dim i As Object, U_profiles As Object, name(99) As String, profileName As String
+        Dim i As Object, U_profiles As Object, name(99) As String
         cmb_profile.Items.Clear()
 
         'Load on frm_profile_Load and btn_remove_Click
@@ -141,9 +141,8 @@ Public Class frm_profile
         ' If the stored current user has no name, the first slot that has a name becomes current.
         If currentUserName = "" Then
             For i = 0 To 99
-                profileName = U_profiles.GetString("user" + Format(i, "00"), "name", "")
-                If profileName <> "" Then
-                    currentUserName = profileName
+                If name(i) <> "" Then
+                    currentUserName = name(i)
                     currentUserID = ("user" + Format(i, "00"))
                     Exit For
                 End If
